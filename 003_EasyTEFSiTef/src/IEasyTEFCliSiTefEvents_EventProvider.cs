@@ -1776,7 +1776,7 @@ namespace EasyTEFSiTef
 			}
 		}
 		/// <summary>
-		/// Dispose does not unadvise subscribed handlers. It only runs finalization directly.
+		/// Dispose runs finalization directly, which unadvises every subscribed handler.
 		/// </summary>
 		public void Dispose()
 		{
