@@ -3,8 +3,8 @@ namespace EasyTEF
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// The component's outgoing event interface. The Guid is the IID that the event provider asks the
-    /// component's connection point container for, so it must match the bytes in the provider's Init.
+    /// The component's outgoing event interface. The Guid is the IID that the event provider's Init
+    /// asks the component's connection point container for.
     /// </summary>
     [Guid("270685F5-D03F-4BFD-BAF7-425EA8E718EB")]
     public interface IEasyTEFDiscadoEvents

@@ -25,15 +25,14 @@ namespace EasyTEF {
         /// that still holds cookies is never replaced.
         /// </summary>
         private void Init() {
-            System.Runtime.InteropServices.ComTypes.IConnectionPoint x_connectionpoint = null;
-            // These 16 bytes identify the outgoing event interface. They must match an interface
-            // the component exposes as a connection point, or the lookup fails and no handler can
-            // be attached.
-            System.Guid iid_sink = new System.Guid(new byte[16] { 0xF5, 0x85, 0x06, 0x27, 0x3F, 0xD0, 0xFD, 0x4B, 0xBA, 0xF7, 0x42, 0x5E, 0xA8, 0xE7, 0x18, 0xEB });
+            System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint;
+            // The IID of the outgoing event interface. The component must expose it as a
+            // connection point, or the lookup fails and no handler can be attached.
+            System.Guid iid_sink = typeof(IEasyTEFDiscadoEvents).GUID;
             // With this ComTypes declaration, a failing HRESULT is thrown as an exception before
             // either field is assigned. Both stay null, so the next add retries from scratch.
-            m_ConnectionPointContainer.FindConnectionPoint(ref iid_sink, out x_connectionpoint);
-            m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)x_connectionpoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref iid_sink, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
         /// <summary>

@@ -3,8 +3,8 @@ using System.Runtime.InteropServices;
 namespace EasyTEFSiTef
 {
     /// <summary>
-    /// The component's outgoing event interface. The Guid is the IID that the event provider asks the
-    /// component's connection point container for, so it must match the bytes in the provider's Init.
+    /// The component's outgoing event interface. The Guid is the IID that the event provider's Init
+    /// asks the component's connection point container for.
     /// </summary>
     [Guid("402E27A3-9541-4515-812B-C376CF2A9CBD")]
     public interface IEasyTEFCliSiTefEvents

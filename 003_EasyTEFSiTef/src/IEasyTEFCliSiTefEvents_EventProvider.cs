@@ -40,33 +40,15 @@ namespace EasyTEFSiTef
 		/// </summary>
 		private void Init()
 		{
-			IConnectionPoint connectionPoint = null;
-			// These bytes form the identifier of the event interface whose connection point is
-			// wanted. It must match the interface the sink helper implements.
-			Guid guid = new Guid(new byte[]
-			{
-				163,
-				39,
-				46,
-				64,
-				65,
-				149,
-				21,
-				69,
-				129,
-				43,
-				195,
-				118,
-				207,
-				42,
-				156,
-				189
-			});
+			IConnectionPoint connectionPoint;
+			// The identifier of the event interface whose connection point is wanted. It is the
+			// interface the sink helper implements.
+			Guid guid = typeof(IEasyTEFCliSiTefEvents).GUID;
 			// The connection point is looked up by the event interface's identifier. The interop
 			// signature has no HRESULT return, so a failed lookup comes back as an exception and
 			// not as a null.
 			this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out connectionPoint);
-			this.m_ConnectionPoint = (connectionPoint as IConnectionPoint);
+			this.m_ConnectionPoint = connectionPoint;
 			// Init replaces the list without checking the old one. It runs only while
 			// m_ConnectionPoint is null, and the list is null at that point too, so no helper is
 			// dropped.
