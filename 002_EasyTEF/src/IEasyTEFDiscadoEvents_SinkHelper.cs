@@ -71,7 +71,6 @@ namespace EasyTEF
             if (m_OnAbrirComprovanteNaoFiscalVinculadoDelegate != null)
             {
                 m_OnAbrirComprovanteNaoFiscalVinculadoDelegate(ref a, b, c);
-                return;
             }
         }
         public void OnAbrirRelatorioGerencial()
@@ -79,7 +78,6 @@ namespace EasyTEF
             if (m_OnAbrirRelatorioGerencialDelegate != null)
             {
                 m_OnAbrirRelatorioGerencialDelegate();
-                return;
             }
         }
         /// <summary>
@@ -91,7 +89,6 @@ namespace EasyTEF
             if (m_OnAposTransacaoNegadaDelegate != null)
             {
                 m_OnAposTransacaoNegadaDelegate(a);
-                return;
             }
         }
         /// <summary>
@@ -104,7 +101,6 @@ namespace EasyTEF
             if (m_OnEfetuarFormaPagamentoDelegate != null)
             {
                 m_OnEfetuarFormaPagamentoDelegate(ref a, b, ref c);
-                return;
             }
         }
         public void OnEncerrarCupomFiscal()
@@ -112,7 +108,6 @@ namespace EasyTEF
             if (m_OnEncerrarCupomFiscalDelegate != null)
             {
                 m_OnEncerrarCupomFiscalDelegate();
-                return;
             }
         }
         public void OnFecharComprovanteNaoFiscalVinculado()
@@ -120,7 +115,6 @@ namespace EasyTEF
             if (m_OnFecharComprovanteNaoFiscalVinculadoDelegate != null)
             {
                 m_OnFecharComprovanteNaoFiscalVinculadoDelegate();
-                return;
             }
         }
         public void OnFecharRelatorioGerencial(ref bool a)
@@ -128,7 +122,6 @@ namespace EasyTEF
             if (m_OnFecharRelatorioGerencialDelegate != null)
             {
                 m_OnFecharRelatorioGerencialDelegate(ref a);
-                return;
             }
         }
         /// <summary>
@@ -139,7 +132,6 @@ namespace EasyTEF
             if (m_OnGerarIdentificadorDelegate != null)
             {
                 m_OnGerarIdentificadorDelegate(ref a);
-                return;
             }
         }
         public void OnAposImprimir1aViaCupomTEF()
@@ -147,7 +139,6 @@ namespace EasyTEF
             if (m_OnAposImprimir1aViaCupomTEFDelegate != null)
             {
                 m_OnAposImprimir1aViaCupomTEFDelegate();
-                return;
             }
         }
         /// <summary>
@@ -159,7 +150,6 @@ namespace EasyTEF
             if (m_OnImpressoraTemPapelDelegate != null)
             {
                 m_OnImpressoraTemPapelDelegate(ref a);
-                return;
             }
         }
         public void OnImprimirRelatorioGerencial(object a, ref bool b)
@@ -167,7 +157,6 @@ namespace EasyTEF
             if (m_OnImprimirRelatorioGerencialDelegate != null)
             {
                 m_OnImprimirRelatorioGerencialDelegate(a, ref b);
-                return;
             }
         }
         public void OnIniciarFechamentoCupomFiscal(ref bool a, object b, ref string c)
@@ -175,7 +164,6 @@ namespace EasyTEF
             if (m_OnIniciarFechamentoCupomFiscalDelegate != null)
             {
                 m_OnIniciarFechamentoCupomFiscalDelegate(ref a, b, ref c);
-                return;
             }
         }
         public void OnTerminarFechamentoCupom(ref bool a, object b, ref string c)
@@ -183,7 +171,6 @@ namespace EasyTEF
             if (m_OnTerminarFechamentoCupomDelegate != null)
             {
                 m_OnTerminarFechamentoCupomDelegate(ref a, b, ref c);
-                return;
             }
         }
         public void OnTerminarCancelamentoMultiplosCartoes()
@@ -191,7 +178,6 @@ namespace EasyTEF
             if (m_OnTerminarCancelamentoMultiplosCartoesDelegate != null)
             {
                 m_OnTerminarCancelamentoMultiplosCartoesDelegate();
-                return;
             }
         }
         public void OnUsarComprovanteNaoFiscalVinculado(object a, ref bool b)
@@ -199,7 +185,6 @@ namespace EasyTEF
             if (m_OnUsarComprovanteNaoFiscalVinculadoDelegate != null)
             {
                 m_OnUsarComprovanteNaoFiscalVinculadoDelegate(a, ref b);
-                return;
             }
         }
         public void OnSubTotalizarCupom(ref bool a, object b, ref string c)
@@ -207,7 +192,6 @@ namespace EasyTEF
             if (m_OnSubTotalizarCupomDelegate != null)
             {
                 m_OnSubTotalizarCupomDelegate(ref a, b, ref c);
-                return;
             }
         }
         /// <summary>
@@ -219,7 +203,6 @@ namespace EasyTEF
             if (m_OnValorPersonalizadoReqDelegate != null)
             {
                 m_OnValorPersonalizadoReqDelegate(ref a, ref b);
-                return;
             }
         }
         public void OnImprimirLeituraX(ref bool a)
@@ -227,7 +210,6 @@ namespace EasyTEF
             if (m_OnImprimirLeituraXDelegate != null)
             {
                 m_OnImprimirLeituraXDelegate(ref a);
-                return;
             }
         }
         public void OnAntesConfirmacao()
@@ -235,7 +217,6 @@ namespace EasyTEF
             if (m_OnAntesConfirmacaoDelegate != null)
             {
                 m_OnAntesConfirmacaoDelegate();
-                return;
             }
         }
         public void OnAposConfirmacao()
@@ -243,7 +224,6 @@ namespace EasyTEF
             if (m_OnAposConfirmacaoDelegate != null)
             {
                 m_OnAposConfirmacaoDelegate();
-                return;
             }
         }
         public void OnAntesNaoConfirmacao()
@@ -251,7 +231,6 @@ namespace EasyTEF
             if (m_OnAntesNaoConfirmacaoDelegate != null)
             {
                 m_OnAntesNaoConfirmacaoDelegate();
-                return;
             }
         }
         public void OnAposNaoConfirmacao()
@@ -259,7 +238,6 @@ namespace EasyTEF
             if (m_OnAposNaoConfirmacaoDelegate != null)
             {
                 m_OnAposNaoConfirmacaoDelegate();
-                return;
             }
         }
         /// <summary>
@@ -271,7 +249,6 @@ namespace EasyTEF
             if (m_OnAntesEnviarRequisicaoDelegate != null)
             {
                 m_OnAntesEnviarRequisicaoDelegate(a);
-                return;
             }
         }
         public void OnAposImpressoraNaoResponde(bool a)
@@ -279,7 +256,6 @@ namespace EasyTEF
             if (m_OnAposImpressoraNaoRespondeDelegate != null)
             {
                 m_OnAposImpressoraNaoRespondeDelegate(a);
-                return;
             }
         }
         public void OnAntesImprimir1aViaCupomTEF()
@@ -287,7 +263,6 @@ namespace EasyTEF
             if (m_OnAntesImprimir1aViaCupomTEFDelegate != null)
             {
                 m_OnAntesImprimir1aViaCupomTEFDelegate();
-                return;
             }
         }
         public void OnAposLerRespostaRequisicao(object a)
@@ -295,7 +270,6 @@ namespace EasyTEF
             if (m_OnAposLerRespostaRequisicaoDelegate != null)
             {
                 m_OnAposLerRespostaRequisicaoDelegate(a);
-                return;
             }
         }
         /// <summary>
@@ -307,7 +281,6 @@ namespace EasyTEF
             if (m_OnInterromperFluxoDelegate != null)
             {
                 m_OnInterromperFluxoDelegate(ref a);
-                return;
             }
         }
         public void OnImpressaoNaoFiscal(object a, ref bool b)
@@ -315,7 +288,6 @@ namespace EasyTEF
             if (m_OnImpressaoNaoFiscalDelegate != null)
             {
                 m_OnImpressaoNaoFiscalDelegate(a, ref b);
-                return;
             }
         }
     }

@@ -47,7 +47,6 @@ namespace EasyTEFSiTef
             if (this.m_OnAguardarTeclaOperadorDelegate != null)
             {
                 this.m_OnAguardarTeclaOperadorDelegate(aASituacao);
-                return;
             }
         }
 
@@ -56,7 +55,6 @@ namespace EasyTEFSiTef
             if (this.m_OnAposTransacaoNegadaDelegate != null)
             {
                 this.m_OnAposTransacaoNegadaDelegate(aAOperadorCancelou);
-                return;
             }
         }
 
@@ -69,7 +67,6 @@ namespace EasyTEFSiTef
             if (this.m_OnExibirMenuOpcoesOperadorDelegate != null)
             {
                 this.m_OnExibirMenuOpcoesOperadorDelegate(aATitulo, aAItems, ref iPressionada, ref Continuar);
-                return;
             }
         }
 
@@ -78,7 +75,6 @@ namespace EasyTEFSiTef
             if (this.m_OnExibirMensagemDelegate != null)
             {
                 this.m_OnExibirMensagemDelegate(InicioColeta, Terminou, Mensagem);
-                return;
             }
         }
 
@@ -90,7 +86,6 @@ namespace EasyTEFSiTef
             if (this.m_OnLerDadosDiversosDelegate != null)
             {
                 this.m_OnLerDadosDiversosDelegate(aATitulo, aTipo, ref pDadosDiversos, ref Continuar);
-                return;
             }
         }
 
@@ -103,7 +98,6 @@ namespace EasyTEFSiTef
             if (this.m_OnLerRespostaBooleanaDelegate != null)
             {
                 this.m_OnLerRespostaBooleanaDelegate(aATitulo, ref pResposta);
-                return;
             }
         }
 
@@ -116,7 +110,6 @@ namespace EasyTEFSiTef
             if (this.m_OnLerValorDelegate != null)
             {
                 this.m_OnLerValorDelegate(aATitulo, aMinimo, aMaximo, ref pBufferValor, ref Continuar);
-                return;
             }
         }
 
@@ -125,7 +118,6 @@ namespace EasyTEFSiTef
             if (this.m_OnLimparMensagemDelegate != null)
             {
                 this.m_OnLimparMensagemDelegate(InicioColeta, Terminou);
-                return;
             }
         }
 
@@ -138,7 +130,6 @@ namespace EasyTEFSiTef
             if (this.m_OnAbrirComprovanteNaoFiscalVinculadoDelegate != null)
             {
                 this.m_OnAbrirComprovanteNaoFiscalVinculadoDelegate(ref pAbriuComprovanteNaoFiscalVinculado, CupomFiscal, ValorTotalCupom);
-                return;
             }
         }
 
@@ -147,7 +138,6 @@ namespace EasyTEFSiTef
             if (this.m_OnAbrirRelatorioGerencialDelegate != null)
             {
                 this.m_OnAbrirRelatorioGerencialDelegate();
-                return;
             }
         }
 
@@ -160,7 +150,6 @@ namespace EasyTEFSiTef
             if (this.m_OnEfetuarFormaPagamentoDelegate != null)
             {
                 this.m_OnEfetuarFormaPagamentoDelegate(ref pOpcaoUsada, aAModalidades, ref pBufferFormaPagamento);
-                return;
             }
         }
 
@@ -169,7 +158,6 @@ namespace EasyTEFSiTef
             if (this.m_OnEncerrarCupomFiscalDelegate != null)
             {
                 this.m_OnEncerrarCupomFiscalDelegate();
-                return;
             }
         }
 
@@ -178,7 +166,6 @@ namespace EasyTEFSiTef
             if (this.m_OnFecharComprovanteNaoFiscalVinculadoDelegate != null)
             {
                 this.m_OnFecharComprovanteNaoFiscalVinculadoDelegate(ref pFechouComprovanteNaoFiscalVinculado);
-                return;
             }
         }
 
@@ -187,7 +174,6 @@ namespace EasyTEFSiTef
             if (this.m_OnFecharRelatorioGerencialDelegate != null)
             {
                 this.m_OnFecharRelatorioGerencialDelegate(ref pFechouRelatorioGerencial);
-                return;
             }
         }
 
@@ -196,7 +182,6 @@ namespace EasyTEFSiTef
             if (this.m_OnGuilhotinar2aViaCupomTEFDelegate != null)
             {
                 this.m_OnGuilhotinar2aViaCupomTEFDelegate();
-                return;
             }
         }
 
@@ -209,7 +194,6 @@ namespace EasyTEFSiTef
             if (this.m_OnImpressoraTemPapelDelegate != null)
             {
                 this.m_OnImpressoraTemPapelDelegate(ref pTemPapel);
-                return;
             }
         }
 
@@ -218,7 +202,6 @@ namespace EasyTEFSiTef
             if (this.m_OnImprimirLeituraXDelegate != null)
             {
                 this.m_OnImprimirLeituraXDelegate(ref pConseguiuImprimirLeituraX);
-                return;
             }
         }
 
@@ -231,7 +214,6 @@ namespace EasyTEFSiTef
             if (this.m_OnImprimirRelatorioGerencialDelegate != null)
             {
                 this.m_OnImprimirRelatorioGerencialDelegate(aAComprovantes, ref pConseguiuImprimirTodos);
-                return;
             }
         }
 
@@ -244,7 +226,6 @@ namespace EasyTEFSiTef
             if (this.m_OnIniciarFechamentoCupomFiscalDelegate != null)
             {
                 this.m_OnIniciarFechamentoCupomFiscalDelegate(ref pCupomAberto, aAModalidades, ref BufferFormaPagamento);
-                return;
             }
         }
 
@@ -253,7 +234,6 @@ namespace EasyTEFSiTef
             if (this.m_OnTerminarFechamentoCupomDelegate != null)
             {
                 this.m_OnTerminarFechamentoCupomDelegate(ref pDefinicaoFormasPagamento, aAModalidades, ref BufferFormaPagamento);
-                return;
             }
         }
 
@@ -262,7 +242,6 @@ namespace EasyTEFSiTef
             if (this.m_OnTerminarCancelamentoMultiplosCartoesDelegate != null)
             {
                 this.m_OnTerminarCancelamentoMultiplosCartoesDelegate();
-                return;
             }
         }
 
@@ -274,7 +253,6 @@ namespace EasyTEFSiTef
             if (this.m_OnUsarComprovanteNaoFiscalVinculadoDelegate != null)
             {
                 this.m_OnUsarComprovanteNaoFiscalVinculadoDelegate(pEhPreApresentacao, ref pUsouComprovanteNaoFiscalVinculado);
-                return;
             }
         }
 
@@ -283,7 +261,6 @@ namespace EasyTEFSiTef
             if (this.m_OnSubTotalizarCupomDelegate != null)
             {
                 this.m_OnSubTotalizarCupomDelegate(ref pCupomAberto, aAModalidades, ref BufferFormaPagamento);
-                return;
             }
         }
 
@@ -292,7 +269,6 @@ namespace EasyTEFSiTef
             if (this.m_OnVerificarCupomFiscalAbertoDelegate != null)
             {
                 this.m_OnVerificarCupomFiscalAbertoDelegate(ref pCupomAberto);
-                return;
             }
         }
 
@@ -305,7 +281,6 @@ namespace EasyTEFSiTef
             if (this.m_OnInterromperColetaDadosDelegate != null)
             {
                 this.m_OnInterromperColetaDadosDelegate(ref Resposta);
-                return;
             }
         }
 
