@@ -54,7 +54,7 @@ Public Enum MetodoECF
 End Enum
 
 <Runtime.InteropServices.Guid("03EE629E-B11A-489D-91E1-7AD1565D67E3")> _
-    Public Enum TipoCieloPremia
+Public Enum TipoCieloPremia
     tcpNenhuma = 0
     tcpDesconto = 1
     tcpSaque = 2

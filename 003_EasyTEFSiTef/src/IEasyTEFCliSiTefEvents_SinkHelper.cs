@@ -1,6 +1,5 @@
 namespace EasyTEFSiTef
 {
-    using System.Runtime.CompilerServices;
     using System.Runtime.InteropServices;
 
     /// <summary>
