@@ -63,14 +63,14 @@ namespace EasyTEF
         /// back to the component. With no handler, the component gets the flag exactly as it sent
         /// it.
         /// </summary>
-        public void OnAbrirComprovanteNaoFiscalVinculado(ref bool a, string b, double c)
+        public void OnAbrirComprovanteNaoFiscalVinculado(ref bool pAbriuComprovanteNaoFiscalVinculado, string CupomFiscal, double ValorTotalCupom)
         {
             // The field is read twice, once for the null check and once for the call. If another
             // thread clears the field between the two reads, the call can throw a
             // NullReferenceException.
             if (m_OnAbrirComprovanteNaoFiscalVinculadoDelegate != null)
             {
-                m_OnAbrirComprovanteNaoFiscalVinculadoDelegate(ref a, b, c);
+                m_OnAbrirComprovanteNaoFiscalVinculadoDelegate(ref pAbriuComprovanteNaoFiscalVinculado, CupomFiscal, ValorTotalCupom);
             }
         }
         public void OnAbrirRelatorioGerencial()
@@ -84,11 +84,11 @@ namespace EasyTEF
         /// A by-value flag: anything the handler assigns to it stays on this side and never reaches
         /// the component.
         /// </summary>
-        public void OnAposTransacaoNegada(bool a)
+        public void OnAposTransacaoNegada(bool aAOperadorCancelou)
         {
             if (m_OnAposTransacaoNegadaDelegate != null)
             {
-                m_OnAposTransacaoNegadaDelegate(a);
+                m_OnAposTransacaoNegadaDelegate(aAOperadorCancelou);
             }
         }
         /// <summary>
@@ -96,11 +96,11 @@ namespace EasyTEF
         /// component. The object argument is passed through unchanged, and any change the handler
         /// makes to it is not sent back.
         /// </summary>
-        public void OnEfetuarFormaPagamento(ref bool a, object b, ref string c)
+        public void OnEfetuarFormaPagamento(ref bool pOpcaoUsada, object aAModalidades, ref string pBufferFormaPagamento)
         {
             if (m_OnEfetuarFormaPagamentoDelegate != null)
             {
-                m_OnEfetuarFormaPagamentoDelegate(ref a, b, ref c);
+                m_OnEfetuarFormaPagamentoDelegate(ref pOpcaoUsada, aAModalidades, ref pBufferFormaPagamento);
             }
         }
         public void OnEncerrarCupomFiscal()
@@ -117,11 +117,11 @@ namespace EasyTEF
                 m_OnFecharComprovanteNaoFiscalVinculadoDelegate();
             }
         }
-        public void OnFecharRelatorioGerencial(ref bool a)
+        public void OnFecharRelatorioGerencial(ref bool pFechouRelatorioGerencial)
         {
             if (m_OnFecharRelatorioGerencialDelegate != null)
             {
-                m_OnFecharRelatorioGerencialDelegate(ref a);
+                m_OnFecharRelatorioGerencialDelegate(ref pFechouRelatorioGerencial);
             }
         }
         /// <summary>
@@ -145,32 +145,32 @@ namespace EasyTEF
         /// Only a registered handler can change this flag. Without one, the component reads back
         /// the value it supplied.
         /// </summary>
-        public void OnImpressoraTemPapel(ref bool a)
+        public void OnImpressoraTemPapel(ref bool pTemPapel)
         {
             if (m_OnImpressoraTemPapelDelegate != null)
             {
-                m_OnImpressoraTemPapelDelegate(ref a);
+                m_OnImpressoraTemPapelDelegate(ref pTemPapel);
             }
         }
-        public void OnImprimirRelatorioGerencial(object a, ref bool b)
+        public void OnImprimirRelatorioGerencial(object aAComprovantes, ref bool pConseguiuImprimirTodos)
         {
             if (m_OnImprimirRelatorioGerencialDelegate != null)
             {
-                m_OnImprimirRelatorioGerencialDelegate(a, ref b);
+                m_OnImprimirRelatorioGerencialDelegate(aAComprovantes, ref pConseguiuImprimirTodos);
             }
         }
-        public void OnIniciarFechamentoCupomFiscal(ref bool a, object b, ref string c)
+        public void OnIniciarFechamentoCupomFiscal(ref bool pCupomAberto, object aAModalidades, ref string BufferFormaPagamento)
         {
             if (m_OnIniciarFechamentoCupomFiscalDelegate != null)
             {
-                m_OnIniciarFechamentoCupomFiscalDelegate(ref a, b, ref c);
+                m_OnIniciarFechamentoCupomFiscalDelegate(ref pCupomAberto, aAModalidades, ref BufferFormaPagamento);
             }
         }
-        public void OnTerminarFechamentoCupom(ref bool a, object b, ref string c)
+        public void OnTerminarFechamentoCupom(ref bool pDefinicaoFormasPagamento, object aAModalidades, ref string BufferFormaPagamento)
         {
             if (m_OnTerminarFechamentoCupomDelegate != null)
             {
-                m_OnTerminarFechamentoCupomDelegate(ref a, b, ref c);
+                m_OnTerminarFechamentoCupomDelegate(ref pDefinicaoFormasPagamento, aAModalidades, ref BufferFormaPagamento);
             }
         }
         public void OnTerminarCancelamentoMultiplosCartoes()
@@ -180,18 +180,18 @@ namespace EasyTEF
                 m_OnTerminarCancelamentoMultiplosCartoesDelegate();
             }
         }
-        public void OnUsarComprovanteNaoFiscalVinculado(object a, ref bool b)
+        public void OnUsarComprovanteNaoFiscalVinculado(object pEhPreApresentacao, ref bool pUsouComprovanteNaoFiscalVinculado)
         {
             if (m_OnUsarComprovanteNaoFiscalVinculadoDelegate != null)
             {
-                m_OnUsarComprovanteNaoFiscalVinculadoDelegate(a, ref b);
+                m_OnUsarComprovanteNaoFiscalVinculadoDelegate(pEhPreApresentacao, ref pUsouComprovanteNaoFiscalVinculado);
             }
         }
-        public void OnSubTotalizarCupom(ref bool a, object b, ref string c)
+        public void OnSubTotalizarCupom(ref bool pCupomAberto, object aAModalidades, ref string BufferFormaPagamento)
         {
             if (m_OnSubTotalizarCupomDelegate != null)
             {
-                m_OnSubTotalizarCupomDelegate(ref a, b, ref c);
+                m_OnSubTotalizarCupomDelegate(ref pCupomAberto, aAModalidades, ref BufferFormaPagamento);
             }
         }
         /// <summary>
@@ -205,11 +205,11 @@ namespace EasyTEF
                 m_OnValorPersonalizadoReqDelegate(ref a, ref b);
             }
         }
-        public void OnImprimirLeituraX(ref bool a)
+        public void OnImprimirLeituraX(ref bool pConseguiuImprimirLeituraX)
         {
             if (m_OnImprimirLeituraXDelegate != null)
             {
-                m_OnImprimirLeituraXDelegate(ref a);
+                m_OnImprimirLeituraXDelegate(ref pConseguiuImprimirLeituraX);
             }
         }
         public void OnAntesConfirmacao()
