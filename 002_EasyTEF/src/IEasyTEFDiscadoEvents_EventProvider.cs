@@ -99,7 +99,6 @@ namespace EasyTEF {
                             // Both fields are null again, so the next add of any event runs Init
                             // and gets a new connection point and a new list.
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         // Stops at the first match. One subscription is removed per call, and the
                         // list has just been shortened.
@@ -142,7 +141,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -183,7 +181,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -224,7 +221,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -265,7 +261,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -306,7 +301,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -346,7 +340,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -386,7 +379,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -427,7 +419,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -466,7 +457,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -506,7 +496,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -547,7 +536,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -588,7 +576,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -629,7 +616,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -670,7 +656,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -711,7 +696,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -752,7 +736,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -792,7 +775,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -832,7 +814,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -872,7 +853,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -913,7 +893,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -952,7 +931,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -992,7 +970,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -1033,7 +1010,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -1074,7 +1050,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -1115,7 +1090,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -1155,7 +1129,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
@@ -1196,7 +1169,6 @@ namespace EasyTEF {
                             System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
                             m_ConnectionPoint = null;
                             m_aEventSinkHelpers = null;
-                            break;
                         }
                         break;
                     }
